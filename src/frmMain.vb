@@ -313,6 +313,8 @@ Public Class frmMain
 
     Private Sub btnDisconnect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDisconnect.Click
         NL.Logout()
+        btnConnect.Enabled = True
+        btnDisconnect.Enabled = False
     End Sub
 
 End Class
