@@ -40,7 +40,7 @@ Public Class WSshell
             Dim answer() As String = reader.ReadLine().Split(ControlChars.Tab)
             SetError(CInt(answer(0)), If(answer(0) = "0", "Success", Uri.UnescapeDataString(answer(1))))
             Return If(ErrNo = 0, Uri.UnescapeDataString(answer(1)), "")
-        Catch ex As Exception
+        Catch
             Disconnect()
             SetError(ErrConnection, "Connection to the lock server lost")
             Return ""
@@ -62,7 +62,6 @@ Public Class WSshell
         Try
             client = New TcpClient(Host, Port)
         Catch ex As Exception
-            Disconnect()
             SetError(ErrConnection, "Cannot connect to " & Host & ":" & Port & ": " & ex.Message)
             Return
         End Try
