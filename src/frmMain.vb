@@ -282,6 +282,8 @@ Public Class frmMain
     End Sub
 
     Private Sub cbxDevs_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxDevs.SelectedIndexChanged
+        ' Clearing the list on a device-count change leaves no item selected.
+        If cbxDevs.SelectedIndex < 0 Then Return
         NL.SelectDevice(cbxDevs.Items(cbxDevs.SelectedIndex).ToString())
     End Sub
 
