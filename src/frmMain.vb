@@ -130,20 +130,27 @@ Public Class frmMain
     ' Each byte determine by the unique location, we called it address.
     Private Sub btnSetDataByte_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSetDataByte.Click
         Dim i As Byte
+        Dim a As UInt16
         ' Both fields are required. In decimal mode the text must parse as 0 to 255. In character
         ' mode it must be exactly one character with a code up to 255.
         If txtAddress.Text = "" Or txtSetDataByte.Text = "" Then
             Return
         End If
 
-        If rdbDecimal.Checked Then
-            i = Convert.ToByte(txtSetDataByte.Text)
-        Else
-            i = Convert.ToByte(Convert.ToChar(txtSetDataByte.Text))
-        End If
+        Try
+            If rdbDecimal.Checked Then
+                i = Convert.ToByte(txtSetDataByte.Text)
+            Else
+                i = Convert.ToByte(Convert.ToChar(txtSetDataByte.Text))
+            End If
+            a = Convert.ToUInt16(txtAddress.Text)
+        Catch ex As Exception
+            MessageBox.Show("Error: invalid address or data byte")
+            Return
+        End Try
 
         MakeDNparam()
-        NL.SetDataByte(DNvi, DNpw, Convert.ToUInt16(txtAddress.Text), i)
+        NL.SetDataByte(DNvi, DNpw, a, i)
         showerror()
     End Sub
 
@@ -151,12 +158,19 @@ Public Class frmMain
     Private Sub btnGetDataByte_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnGetDataByte.Click
         Dim n As Byte
         Dim i As Char
+        Dim a As UInt16
         If txtAddress.Text = "" Then
             Return
         End If
+        Try
+            a = Convert.ToUInt16(txtAddress.Text)
+        Catch ex As Exception
+            MessageBox.Show("Error: invalid address")
+            Return
+        End Try
         MakeDNparam()
         n = 0
-        n = NL.GetDataByte(DNvi, DNpw, Convert.ToUInt16(txtAddress.Text))
+        n = NL.GetDataByte(DNvi, DNpw, a)
         ' The label is updated only on success; on failure it keeps its previous text.
         If NL.ErrNo = 0 Then
             If rdbDecimal.Checked Then
@@ -172,24 +186,42 @@ Public Class frmMain
 
     ' Set string to NovinNETLock start from unique location (start address) In this VB.NET version. We just implemented ASCII
     Private Sub btnSetDataBlock_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSetDataBlock.Click
+        Dim a As UInt16
+        Dim n As UInt16
         If txtSAddress.Text = "" Or txtDataLen.Text = "" Then Return
+        Try
+            a = Convert.ToUInt16(txtSAddress.Text)
+            n = Convert.ToUInt16(txtDataLen.Text)
+        Catch ex As Exception
+            MessageBox.Show("Error: invalid start address or length")
+            Return
+        End Try
 
         MakeDNparam()
-        NL.SetDataBlockStr(DNvi, DNpw, Convert.ToUInt16(txtSAddress.Text), Convert.ToUInt16(txtDataLen.Text), txtSetDataBlock.Text, " ")
+        NL.SetDataBlockStr(DNvi, DNpw, a, n, txtSetDataBlock.Text, " ")
         showerror()
     End Sub
 
     ' String reading from NovinNETLock start from start address. size of read bytes is indicated by length parameter
     Private Sub btnGetDataBlock_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnGetDataBlock.Click
         Dim s As String
+        Dim a As UInt16
+        Dim n As UInt16
 
         If txtSAddress.Text = "" Or txtDataLen.Text = "" Then
             Return
         End If
+        Try
+            a = Convert.ToUInt16(txtSAddress.Text)
+            n = Convert.ToUInt16(txtDataLen.Text)
+        Catch ex As Exception
+            MessageBox.Show("Error: invalid start address or length")
+            Return
+        End Try
 
         s = ""
         MakeDNparam()
-        s = NL.GetDataBlockStr(DNvi, DNpw, Convert.ToUInt16(txtSAddress.Text), Convert.ToUInt16(txtDataLen.Text))
+        s = NL.GetDataBlockStr(DNvi, DNpw, a, n)
         ' Cleared first so a failed read shows an empty box rather than old data.
         lblGetDataBlock.Text = ""
         If NL.ErrNo = 0 Then
@@ -203,6 +235,7 @@ Public Class frmMain
     Private Sub btnGetEncryption_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnGetEncryption.Click
         Dim c As String
         Dim d As String
+        Dim r As UInt16
 
         If txtRepetition.Text = "" Then
             Return
@@ -213,13 +246,19 @@ Public Class frmMain
         If txtVID.Text = "" Then
             Return
         End If
+        Try
+            r = Convert.ToUInt16(txtRepetition.Text)
+        Catch ex As Exception
+            MessageBox.Show("Error: invalid repetition")
+            Return
+        End Try
         MakeDNparam()
         ' The plain text goes through the same 16-long, "." delimited conversion as the password.
         ' Decryption reverses it with ConvDelimiteredStringToString, so both sides must use the
         ' same length and separator.
         d = NL.ConvStringToDelimiteredString(txtPData.Text, 16, ".")
         ' Decryption must use the same repetition count to get the text back.
-        c = NL.GetEncryption(DNvi, DNpw, d, Convert.ToUInt16(txtRepetition.Text))
+        c = NL.GetEncryption(DNvi, DNpw, d, r)
 
         ' Previously get encryption VData, now we wants show it.
         txtCData.Text = ""
@@ -233,6 +272,7 @@ Public Class frmMain
     Private Sub btnGetDecryption_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnGetDecryption.Click
         Dim c As String
         Dim d As String
+        Dim r As UInt16
         If txtRepetition.Text = "" Then
             Return
         End If
@@ -242,9 +282,15 @@ Public Class frmMain
         If txtVID.Text = "" Then
             Return
         End If
+        Try
+            r = Convert.ToUInt16(txtRepetition.Text)
+        Catch ex As Exception
+            MessageBox.Show("Error: invalid repetition")
+            Return
+        End Try
         MakeDNparam()
         c = txtCData.Text
-        d = NL.GetDecryption(DNvi, DNpw, c, Convert.ToUInt16(txtRepetition.Text))
+        d = NL.GetDecryption(DNvi, DNpw, c, r)
 
         ' Previously get decryption VData, now we wants show important point is
         ' the VData is variant data.

@@ -156,6 +156,10 @@ Public Class FrmMainTests
         CType(Find("rdbCharacter"), RadioButton).Checked = True
         Assert.Equal("", Click("btnGetDataByte"))
         Assert.Equal("A", Find("lblGetDataByte").Text)
+        Find("txtSetDataByte").Text = "300"
+        Assert.Equal("Error: invalid address or data byte", Click("btnSetDataByte"))
+        Find("txtAddress").Text = "1O"
+        Assert.Equal("Error: invalid address", Click("btnGetDataByte"))
     End Sub
 
     <Fact>
@@ -167,6 +171,9 @@ Public Class FrmMainTests
         Assert.Equal("", Click("btnSetDataBlock"))
         Assert.Equal("", Click("btnGetDataBlock"))
         Assert.Equal("abc     ", Find("lblGetDataBlock").Text)
+        Find("txtDataLen").Text = "8b"
+        Assert.Equal("Error: invalid start address or length", Click("btnSetDataBlock"))
+        Assert.Equal("Error: invalid start address or length", Click("btnGetDataBlock"))
     End Sub
 
     <Fact>
@@ -181,6 +188,9 @@ Public Class FrmMainTests
         Find("txtPData").Text = ""
         Assert.Equal("", Click("btnGetDecryption"))
         Assert.Equal("Hello lock", Find("txtPData").Text)
+        Find("txtRepetition").Text = "x"
+        Assert.Equal("Error: invalid repetition", Click("btnGetEncryption"))
+        Assert.Equal("Error: invalid repetition", Click("btnGetDecryption"))
     End Sub
 
     <Fact>
