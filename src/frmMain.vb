@@ -309,7 +309,7 @@ Public Class frmMain
         NL.Host = txtHost.Text
         Try
             NL.Port = Convert.ToUInt16(txtPort.Text)
-        Catch obex As Exception
+        Catch ex As Exception
             MessageBox.Show("Error: invalid port number")
             Return
         End Try
@@ -340,8 +340,7 @@ Public Class frmMain
         NL.Host = txtHost.Text
         Try
             NL.Port = Convert.ToUInt16(txtPort.Text)
-        Catch obex As Exception
-            Dim ex As Exception = obex
+        Catch ex As Exception
             MessageBox.Show("Error: invalid port number ")
             Return
         End Try
