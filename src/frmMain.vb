@@ -169,7 +169,6 @@ Public Class frmMain
             Return
         End Try
         MakeDNparam()
-        n = 0
         n = NL.GetDataByte(DNvi, DNpw, a)
         ' The label is updated only on success; on failure it keeps its previous text.
         If NL.ErrNo = 0 Then
@@ -219,7 +218,6 @@ Public Class frmMain
             Return
         End Try
 
-        s = ""
         MakeDNparam()
         s = NL.GetDataBlockStr(DNvi, DNpw, a, n)
         ' Cleared first so a failed read shows an empty box rather than old data.
@@ -240,8 +238,6 @@ Public Class frmMain
         If txtRepetition.Text = "" Then
             Return
         End If
-        d = ""
-        c = ""
         ' Make sure that we have VID for this operation.
         If txtVID.Text = "" Then
             Return
@@ -276,8 +272,6 @@ Public Class frmMain
         If txtRepetition.Text = "" Then
             Return
         End If
-        d = ""
-        c = ""
         ' Make sure that we have VID for this operation.
         If txtVID.Text = "" Then
             Return
